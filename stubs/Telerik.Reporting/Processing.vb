@@ -58,20 +58,26 @@ Namespace Telerik.Reporting.Processing
                 Return html.Append("</div>").ToString()
             End Function
 
-            Private Function RenderItem(item As ReportItemBase, row As Object) As String
-                Dim style = Css(item, row)
+            ' The item as an element with its colours: a text box as a span, others as a div, or as the
+            ' crosstab's cell element that is given, such as "td".
+            Private Function RenderItem(item As ReportItemBase, row As Object, Optional element As String = Nothing) As String
+                Dim content As String
                 If TypeOf item Is TextBox Then
                     Dim box As TextBox = item
                     Dim value = If(box.Value.StartsWith("="), Eval(box.Value, row), Embedded(box.Value, row))
-                    Return $"<span{style}>{WebUtility.HtmlEncode(String.Format(CultureInfo.CurrentCulture, If(box.Format, "{0}"), value))}</span>"
+                    content = WebUtility.HtmlEncode(String.Format(CultureInfo.CurrentCulture, If(box.Format, "{0}"), value))
+                    element = If(element, "span")
                 ElseIf TypeOf item Is SubReport Then
                     Dim subReport As SubReport = item
                     Dim given = subReport.Parameters.Select(Function(p) New Parameter(p.Name, Eval(p.Value, row))).ToList()
-                    Return $"<div{style}>{New ReportContext(subReport.ReportSource, given).Render()}</div>"
+                    content = New ReportContext(subReport.ReportSource, given).Render()
                 ElseIf TypeOf item Is Crosstab Then
                     Return RenderCrosstab(item)
+                Else
+                    content = String.Join(" ", item.Items.Select(Function(inner) RenderItem(inner, row)))
                 End If
-                Return $"<div{style}>{String.Join(" ", item.Items.Select(Function(inner) RenderItem(inner, row)))}</div>"
+                element = If(element, "div")
+                Return $"<{element}{Css(item, row)}>{content}</{element.Split(" "c)(0)}>"
             End Function
 
             ' The corner and a header cell for each column, then a row for each leaf of the row groups.
@@ -79,9 +85,9 @@ Namespace Telerik.Reporting.Processing
                 Dim rows = Me.Rows(crosstab.DataSource).Cast(Of Object)().ToList()
                 Dim columns = crosstab.ColumnGroups.SelectMany(Function(group) Split(group, rows).Select(Function(part) (group, part))).ToList()
                 Dim corner = crosstab.Corner.Cells(0)
-                Dim html As New StringBuilder($"<table border=""1""><tr><th rowspan=""{corner.RowSpan}"" colspan=""{corner.ColumnSpan}"">{RenderItem(corner.Item, Nothing)}</th>")
+                Dim html As New StringBuilder($"<table border=""1""><tr>{RenderItem(corner.Item, Nothing, $"th rowspan=""{corner.RowSpan}"" colspan=""{corner.ColumnSpan}""")}")
                 For Each column In columns
-                    html.Append($"<th>{RenderItem(column.group.ReportItem, column.part(0))}</th>")
+                    html.Append(RenderItem(column.group.ReportItem, column.part(0), "th"))
                 Next
                 html.Append("</tr>")
                 For Each line In RowLines(crosstab.RowGroups, rows, columns.Select(Function(column) column.part).ToList(), crosstab.Body.Cells(0).Item)
@@ -98,9 +104,9 @@ Namespace Telerik.Reporting.Processing
                 For Each group In groups
                     For Each part In Split(group, rows)
                         Dim inner = If(group.ChildGroups.Count = 0,
-                            New List(Of String) From {String.Concat(columns.Select(Function(column) $"<td>{RenderItem(cell, part.FirstOrDefault(Function(row) column.Contains(row)))}</td>"))},
+                            New List(Of String) From {String.Concat(columns.Select(Function(column) RenderItem(cell, part.FirstOrDefault(Function(row) column.Contains(row)), "td")))},
                             RowLines(group.ChildGroups, part, columns, cell))
-                        inner(0) = $"<th rowspan=""{inner.Count}"">{RenderItem(group.ReportItem, part(0))}</th>" & inner(0)
+                        inner(0) = RenderItem(group.ReportItem, part(0), $"th rowspan=""{inner.Count}""") & inner(0)
                         lines.AddRange(inner)
                     Next
                 Next

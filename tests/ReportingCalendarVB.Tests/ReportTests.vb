@@ -4,7 +4,7 @@ Public Class ReportTests
     Private Const EventRow As String = "<div><span>([^<]*)</span> <span>([^<]*)</span></div>"
 
     ' A calendar cell: its style, the day number that heads the day's EventsForDayReport, and its event rows.
-    Private Const Cell As String = "<td><div style=""([^""]*)""><div><div><span>(\d*)</span></div>((?:" & EventRow & ")*)</div></div></td>"
+    Private Const Cell As String = "<td style=""([^""]*)""><div><div><span>(\d*)</span></div>((?:" & EventRow & ")*)</div></td>"
 
     Private Const Plain As String = "color:#400000"
     Private Const Weekend As String = "background-color:#ffedc3;color:#ff0000"
@@ -38,11 +38,11 @@ Public Class ReportTests
 
         Assert.Contains(">Calendar Report<", html)
         Assert.Contains(">from 2/26/2026 to 3/3/2026<", html)
-        Assert.Equal({"Sunday", "Monday", "Tuesday", "Thursday", "Friday", "Saturday"}, Regex.Matches(html, "<th><span[^>]*>(\w+)</span></th>").Select(Function(m) m.Groups(1).Value))
+        Assert.Equal({"Sunday", "Monday", "Tuesday", "Thursday", "Friday", "Saturday"}, Regex.Matches(html, "<th style=""[^""]*"">(\w+)</th>").Select(Function(m) m.Groups(1).Value))
         Dim rows = html.Split("<tr>").Skip(2).ToArray()
         Assert.Equal(2, rows.Length)
-        Assert.Matches("^<th rowspan=""1""><span[^>]*>February, 2026</span></th><th rowspan=""1""><span[^>]*>9</span></th>", rows(0))
-        Assert.Matches("^<th rowspan=""1""><span[^>]*>March, 2026</span></th><th rowspan=""1""><span[^>]*>10</span></th>", rows(1))
+        Assert.Matches("^<th rowspan=""1""[^>]*>February, 2026</th><th rowspan=""1""[^>]*>9</th><td", rows(0))
+        Assert.Matches("^<th rowspan=""1""[^>]*>March, 2026</th><th rowspan=""1""[^>]*>10</th><td", rows(1))
         Dim cells = Regex.Matches(html, Cell)
         Assert.Equal({"", "", "", "26", "27", "28", "1", "2", "3", "", "", ""}, cells.Select(Function(c) c.Groups(2).Value))
         Assert.Equal({NoDay, NoDay, NoDay, Plain, Plain, Weekend, Weekend, Plain, Plain, NoDay, NoDay, NoDay}, cells.Select(Function(c) c.Groups(1).Value))
