@@ -32,7 +32,7 @@ Namespace Telerik.Reporting.Processing
             Private ReadOnly parameters As New Dictionary(Of String, Object)()
             Private tokens As List(Of String)
             Private position As Integer
-            Private item As Object
+            Private dataItem As Object
 
             Public Sub New(report As Report, given As List(Of Parameter))
                 Me.report = report
@@ -158,7 +158,7 @@ Namespace Telerik.Reporting.Processing
                 If text Is Nothing OrElse Not text.StartsWith("=") Then Return value
                 tokens = Regex.Matches(text.Substring(1), "\w+|""(?:[^""]|"""")*""|\S").Select(Function(m) m.Value).ToList()
                 position = 0
-                item = row
+                dataItem = row
                 Return Expression()
             End Function
 
@@ -189,7 +189,7 @@ Namespace Telerik.Reporting.Processing
                     Take()
                     Dim name = Take()
                     ' Fields.Item is the data item itself when it is a scalar, such as a Date.
-                    value = If(name = "Item" AndAlso Type.GetTypeCode(item?.GetType()) <> TypeCode.Object, item, Member(item, name))
+                    value = If(name = "Item" AndAlso Type.GetTypeCode(dataItem?.GetType()) <> TypeCode.Object, dataItem, Member(dataItem, name))
                 ElseIf token = "Parameters" Then
                     Take()
                     Dim name = Take()
