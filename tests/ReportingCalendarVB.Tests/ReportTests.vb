@@ -69,7 +69,7 @@ Public Class ReportTests
         Dim page = "^<!DOCTYPE html><html><head><meta charset=""utf-8""></head><body><div><div><span>{0}</span></div>{1}</div></body></html>$"
 
         ' A day has zero to four random events: render until some come.
-        Dim html = Enumerable.Range(0, 50).Select(Function(i) Render(New EventsForDayReport(), "2026-12-15")).First(Function(h) h.Contains("</span> <span>"))
+        Dim html = Enumerable.Range(0, 50).Select(Function(i) Render(New EventsForDayReport(), "2026-12-15")).First(Function(h) Regex.IsMatch(h, EventRow))
 
         Assert.Matches(String.Format(page, "15", "(?:" & EventRow & ")+"), html)
         Assert.InRange(CountEvents(html), 1, 4)
