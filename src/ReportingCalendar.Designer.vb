@@ -161,7 +161,7 @@ Partial Class ReportingCalendar
         'textBox6
         '
         Me.textBox6.Location = New Telerik.Reporting.Drawing.PointU(Telerik.Reporting.Drawing.Unit.Inch(0.000039418537198798731R), Telerik.Reporting.Drawing.Unit.Inch(0.6000787615776062R))
-        Me.textBox6.Name = "textBox2"
+        Me.textBox6.Name = "textBox6"
         Me.textBox6.Size = New Telerik.Reporting.Drawing.SizeU(Telerik.Reporting.Drawing.Unit.Inch(5.2999215126037598R), Telerik.Reporting.Drawing.Unit.Inch(0.29992127418518066R))
         Me.textBox6.Style.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
         Me.textBox6.Style.Color = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
