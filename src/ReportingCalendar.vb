@@ -7,14 +7,11 @@ Partial Public Class ReportingCalendar
 #Region "public"
 
     Public Shared Function GetFirstDayOfMonth(ByVal value As DateTime) As DateTime
-        Dim date1 As DateTime = New DateTime(value.Year, value.Month, 1)
-        Return date1
+        Return New DateTime(value.Year, value.Month, 1)
     End Function
 
     Public Shared Function GetLastDayOfMonth(ByVal value As DateTime) As DateTime
-        Dim date1 As DateTime = New DateTime(value.Year, value.Month, 1)
-        Dim date2 As DateTime = date1
-        Return date2.AddMonths(1).AddDays(-1.0)
+        Return New DateTime(value.Year, value.Month, 1).AddMonths(1).AddDays(-1.0)
     End Function
 
     Public Shared Function GetWeekOfYear(ByVal value As DateTime) As Integer
@@ -25,10 +22,8 @@ Partial Public Class ReportingCalendar
     End Function
 
     Public Shared Function GetDayOfWeek(ByVal value As DateTime) As Integer
-        Dim firstIndex As Integer
-        Dim dayIndex As Integer
-        firstIndex = CType(System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek, Integer)
-        dayIndex = CType(value.DayOfWeek, Integer)
+        Dim firstIndex As Integer = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek
+        Dim dayIndex As Integer = value.DayOfWeek
         ' Shifts so the culture's first weekday is 0; adding 7 keeps it non-negative. Example:
         ' Monday-first culture, Sunday gives (0+7-1) Mod 7 = 6.
         Return (dayIndex + 7 - firstIndex) Mod 7
@@ -36,7 +31,7 @@ Partial Public Class ReportingCalendar
 
     Public Shared Function GetDayOfWeekName(ByVal value As DateTime) As String
         Dim names As String() = System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.DayNames
-        Return names(CType(value.DayOfWeek, Integer))
+        Return names(value.DayOfWeek)
     End Function
 
     Public Shared Function IsWeekend(ByVal value As DateTime) As Boolean
